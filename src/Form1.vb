@@ -896,6 +896,10 @@ Public Class Form1
         ProgramForm.ShowDialog()
     End Sub
 
+    Private Sub cmiZavřítProgram_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmiZavřítProgram.Click
+        Me.Close()
+    End Sub
+
     Private Sub ButtonSpecAny1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSpecAny1.Click
         System.Diagnostics.Process.Start("http://www.software-web.example/onlinehelp/gds53.html")
     End Sub

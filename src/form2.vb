@@ -449,6 +449,7 @@ Public Class form2
         ' Scann_3=50, Scann_4 missing and Scann_5=50 deletes Scann_5.
         For v = 0 To Form1.ListOfDrivers.Items.Count - 1
             y = 0
+            poslednihodnota = ""
             Do
                 ' The empty Catch means one failing read or delete skips only that key, not the
                 ' rest of the scan.
