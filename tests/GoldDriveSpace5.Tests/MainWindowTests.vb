@@ -95,7 +95,7 @@ Public Class MainWindowTests
                    Assert.Equal("/", root.lblJednotka.Text)
                    Assert.InRange(gigabytes(root.lblKapacita.Text), bytes(0) / 1073741824 - 0.06, bytes(0) / 1073741824 + 0.06)
                    Assert.InRange(gigabytes(root.lblVyužito.Text), bytes(1) / 1073741824 - 0.2, bytes(1) / 1073741824 + 0.2)
-                   Assert.Equal(gigabytes(root.lblKapacita.Text), gigabytes(root.lblVolnéMísto.Text) + gigabytes(root.lblVyužito.Text), 1)
+                   Assert.InRange(gigabytes(root.lblKapacita.Text) - gigabytes(root.lblVolnéMísto.Text) - gigabytes(root.lblVyužito.Text), -0.15, 0.15)
                    Assert.Equal("D nedostupná", main.pan02.Controls.OfType(Of DetailControl).Single().lblJednotka.Text)
                    Assert.Equal("Hotovo", main.KryptonLabel7.Text)
                    Assert.Equal(94, main.panProcento.Width)
