@@ -677,7 +677,7 @@ Partial Class Form1
         '
         Me.ListOfDrivers.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ListOfDrivers.DropDownWidth = 121
-        Me.ListOfDrivers.Items.AddRange(New Object() {"C", "D", "E", "F", "G", "H", "I", "J", "K", "L", "M", "N", "O", "Q", "R", "S", "T", "U", "V", "W", "X", "Y", "Z"})
+        Me.ListOfDrivers.Items.AddRange(New Object() {"C", "D", "E", "F", "G", "H", "I", "J", "K", "L", "M", "N", "O", "P", "Q", "R", "S", "T", "U", "V", "W", "X", "Y", "Z"})
         Me.ListOfDrivers.Location = New System.Drawing.Point(750, 113)
         Me.ListOfDrivers.Name = "ListOfDrivers"
         Me.ListOfDrivers.Size = New System.Drawing.Size(121, 21)

@@ -122,7 +122,7 @@ Public Class Form1
             Case "2003 Office"
                 KryptonPalette1.BasePaletteMode = PaletteMode.ProfessionalSystem
             Case "SparkleBlue"
-                KryptonPalette1.BasePaletteMode = PaletteMode.Office2010Black
+                KryptonPalette1.BasePaletteMode = PaletteMode.SparkleBlue
             Case "System"
                 KryptonPalette1.BasePaletteMode = PaletteMode.Global
         End Select
@@ -187,8 +187,9 @@ Public Class Form1
                 FileClose(1)
             Catch ex As Exception
                 ' "0.01" marks a failed check. RunWorkerCompleted shows HbtnAktualNelze for it.
+                FileClose(1)
                 netverze = "0.01"
-                HbtnAktualNelze.Visible = True
+                Me.Invoke(Sub() HbtnAktualNelze.Visible = True)
 
             End Try
 
@@ -255,11 +256,12 @@ Public Class Form1
     End Sub
 
     Private Sub bgwAktualizaceAktivac_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwAktualizaceAktivac.RunWorkerCompleted
+        Dim nalezenáVerze As Version = Nothing
         ' A line longer than 10 characters is treated as a failed check, just like "0.01".
         If netverze.Length > 10 Then
             netverze = "0.01"
             HbtnAktualNelze.Visible = True
-        ElseIf netverze > pcverze Then
+        ElseIf Version.TryParse(netverze, nalezenáVerze) AndAlso nalezenáVerze > New Version(pcverze) Then
             HbtnAktualizace.Visible = True
         ElseIf netverze = "0.01" Then
             HbtnAktualNelze.Visible = True
@@ -611,7 +613,8 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Returns the total byte count of all files under DirPath. It also fills SložkaVelikost with
+    ''' Returns the total byte count of all files under DirPath, leaving out subfolders that cannot
+    ''' be read. It also fills SložkaVelikost with
     ''' one row per directory: column 0 holds the path and column 1 the size in MB. Rows are cut
     ''' whenever the directory name changes between consecutive files, so a directory that reappears
     ''' later in the enumeration gets a second row. Setting abort to True stops the loop and returns
@@ -640,7 +643,7 @@ Public Class Form1
         KryptonLabel7.Text = "Příprava na součet zvolené složky"
 
         If includeSubFolders Then
-            files = dirInfo.GetFiles("*", SearchOption.AllDirectories)
+            files = ČitelnéSoubory(dirInfo).ToArray()
         Else
             files = dirInfo.GetFiles("*", SearchOption.TopDirectoryOnly)
         End If
@@ -684,6 +687,21 @@ Public Class Form1
 
         Return SizeCalc
 
+    End Function
+
+    ''' <summary>
+    ''' The files of dirInfo, then those of each subfolder in turn. A subfolder that cannot be read
+    ''' is left out; dirInfo itself that cannot be read throws to the caller.
+    ''' </summary>
+    Private Function ČitelnéSoubory(ByVal dirInfo As DirectoryInfo) As List(Of FileInfo)
+        Dim soubory As New List(Of FileInfo)(dirInfo.GetFiles())
+        For Each podsložka As DirectoryInfo In dirInfo.GetDirectories()
+            Try
+                soubory.AddRange(ČitelnéSoubory(podsložka))
+            Catch ex As UnauthorizedAccessException
+            End Try
+        Next
+        Return soubory
     End Function
 
     Private Sub KryptonButton1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)

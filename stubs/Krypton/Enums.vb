@@ -55,6 +55,7 @@ Namespace ComponentFactory.Krypton.Toolkit
         Office2007Silver
         Office2007Black
         ProfessionalSystem
+        SparkleBlue
         [Global]
     End Enum
 

@@ -37,6 +37,8 @@ Namespace ComponentFactory.Krypton.Toolkit
                     Return If(header, Color.FromArgb(204, 208, 214), Color.FromArgb(238, 240, 243))
                 Case PaletteMode.Office2007Black, PaletteMode.Office2010Black
                     Return If(header, Color.FromArgb(60, 60, 60), Color.FromArgb(196, 196, 196))
+                Case PaletteMode.SparkleBlue
+                    Return If(header, Color.FromArgb(45, 70, 110), Color.FromArgb(205, 215, 230))
                 Case Else
                     Return If(header, SystemColors.ControlDark, SystemColors.Control)
             End Select

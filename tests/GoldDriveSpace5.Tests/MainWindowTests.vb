@@ -124,12 +124,14 @@ Public Class MainWindowTests
     Public Sub DriveHistory_DrawsTheChosenDrive_AndListsItsScans()
         Ui.Run(Sub()
                    ' This start claims Scann_3, the first without a date, and E has no reading for it.
-                   Dim main As Form1 = StartMain(Ini("[DriveInfo-E]", "Scann_0=40", "Scann_1=x", "Scann_2=45", "Scann_4=55",
+                   Dim main As Form1 = StartMain(Ini("[DriveInfo-E]", "Scann_0=40", "Scann_1=x", "Scann_2=45", "Scann_4=55", "[DriveInfo-P]", "Scann_0=70",
                                                      "[DriveDateScann]", "Scann_0=1.1.2026", "Scann_1=2.1.2026", "Scann_2=3.1.2026"))
                    main.ListOfDrivers.SelectedItem = "E"
                    Assert.Equal({40.0, 45.0, 55.0}, main.Chart1.Series(0).Points.Select(Function(p) p.YValues(0)))
                    Assert.Equal({"1: 1.1.2026 >  40%", "2: 3.1.2026 >  45%", "3: nezjištěno >  55%"}, main.lbDatumScannu.Items.Cast(Of String)())
                    Assert.Equal("Hotovo", main.KryptonLabel7.Text)
+                   main.ListOfDrivers.SelectedItem = "P"
+                   Assert.Equal({70.0}, main.Chart1.Series(0).Points.Select(Function(p) p.YValues(0)))
                End Sub)
     End Sub
 
@@ -188,6 +190,18 @@ Public Class MainWindowTests
                    main.KryptonButton6.PerformClick()
                    Assert.StartsWith("Problém s řádkem /nonexistent-gds", Ui.Messages.Single())
                    Assert.Equal("1", FSizeIni().ReadString(folder, "0", "-"))
+
+                   ' A subfolder that this user cannot read is left out, and the rest is still measured.
+                   Dim partly As String = NewFolder(1048576)
+                   Directory.CreateDirectory(Path.Combine(partly, "locked"))
+                   File.WriteAllBytes(Path.Combine(partly, "locked", "data.bin"), New Byte(99) {})
+                   Process.Start("chmod", "700 " & Path.Combine(partly, "locked")).WaitForExit()
+                   Assert.Equal(0, seteuid(65534))
+                   Try
+                       Assert.Equal(1048576L, main.GetFolderSize(partly))
+                   Finally
+                       seteuid(0)
+                   End Try
                End Sub)
     End Sub
 
@@ -272,6 +286,10 @@ Public Class MainWindowTests
                    Assert.Equal({"Úkoly", "Online"}, main.MYjumplist.Categories.Select(Function(c) c.Name))
                End Sub)
     End Sub
+
+    <Runtime.InteropServices.DllImport("libc")>
+    Private Shared Function seteuid(ByVal euid As UInteger) As Integer
+    End Function
 
     Private Shared Function IsOpen(ByVal button As ComponentFactory.Krypton.Toolkit.ButtonSpec) As Boolean
         Return button.Type = ComponentFactory.Krypton.Toolkit.PaletteButtonSpecStyle.DropUpDouble
