@@ -15,7 +15,7 @@ Public Class form2
     Dim ini As New IniReader(My.Application.Info.DirectoryPath & "\set.ini")
     Dim loadFinish As Boolean = False
 
-    Private Sub ProgramForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Collapse every slot first so that only the section chosen by InternCommand is expanded.
         PozavíráníHeaderů()
 
@@ -85,7 +85,7 @@ Public Class form2
         End If
     End Sub
 
-    Private Sub ButtonSpecHeaderGroup1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles hbtnSlot1.Click
+    Private Sub hbtnSlot1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles hbtnSlot1.Click
 
         If hbtnSlot1.Type = PaletteButtonSpecStyle.DropDownDouble Then
             bgSlot1.Size = bgSlot1.MaximumSize
@@ -98,7 +98,7 @@ Public Class form2
         AutoScrollBar()
     End Sub
 
-    Private Sub ButtonSpecHeaderGroup2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles hbtnSlot2.Click
+    Private Sub hbtnSlot2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles hbtnSlot2.Click
 
         If hbtnSlot2.Type = PaletteButtonSpecStyle.DropDownDouble Then
             bgSlot2.Size = bgSlot2.MaximumSize
@@ -111,7 +111,7 @@ Public Class form2
         AutoScrollBar()
     End Sub
 
-    Private Sub ButtonSpecHeaderGroup5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles hbtnSlot3.Click
+    Private Sub hbtnSlot3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles hbtnSlot3.Click
 
         If hbtnSlot3.Type = PaletteButtonSpecStyle.DropDownDouble Then
             bgSlot3.Size = bgSlot3.MaximumSize
@@ -124,7 +124,7 @@ Public Class form2
         AutoScrollBar()
     End Sub
 
-    Private Sub bgbtnText_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles hbtnSlot5.Click
+    Private Sub hbtnSlot5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles hbtnSlot5.Click
 
         If hbtnSlot5.Type = PaletteButtonSpecStyle.DropDownDouble Then
             bgSlot5.Size = bgSlot4.MaximumSize
@@ -136,7 +136,7 @@ Public Class form2
         AutoScrollBar()
     End Sub
 
-    Private Sub bgbtnNastavení_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles hbtnSlot4.Click
+    Private Sub hbtnSlot4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles hbtnSlot4.Click
 
         If hbtnSlot4.Type = PaletteButtonSpecStyle.DropDownDouble Then
             bgSlot4.Size = bgSlot4.MaximumSize
@@ -152,7 +152,7 @@ Public Class form2
     ''' <summary>
     ''' tbP8 is hidden in the designer, so drv8 is written back as it was loaded.
     ''' </summary>
-    Private Sub ButtonSpecHeaderGroup5_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSpecHeaderGroup5.Click
+    Private Sub ButtonSpecHeaderGroup5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSpecHeaderGroup5.Click
         ini.Write("Drive", "drv1", tbP1.Text)
         ini.Write("Drive", "drv2", tbP2.Text)
         ini.Write("Drive", "drv3", tbP3.Text)
@@ -435,7 +435,6 @@ Public Class form2
     Private Sub KryptonButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KryptonButton1.Click
         Dim poslednihodnota As String = ""
         Dim y As Integer = 0
-        Dim x As Integer
         Dim v As Integer
         Dim Výstup As String
         Me.Cursor = Cursors.WaitCursor
@@ -503,7 +502,7 @@ Public Class form2
 
     End Sub
 
-    Private Sub KryptonCheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chbtnScannIfFormClosing.CheckedChanged
+    Private Sub chbtnScannIfFormClosing_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chbtnScannIfFormClosing.CheckedChanged
         HbtnUložit.Visible = True
     End Sub
 
