@@ -34,8 +34,8 @@ Partial Class Form1
         Me.raldaTroKontextMenu = New ComponentFactory.Krypton.Toolkit.KryptonContextMenu()
         Me.KryptonContextMenuHeading2 = New ComponentFactory.Krypton.Toolkit.KryptonContextMenuHeading()
         Me.KryptonContextMenuItems4 = New ComponentFactory.Krypton.Toolkit.KryptonContextMenuItems()
-        Me.cmiRozšířeníNaPlochu = New ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem()
-        Me.cmiZvýrazněníUpomínek = New ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem()
+        Me.cmiRychlýPřehled = New ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem()
+        Me.cmiPročištěníGrafu = New ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem()
         Me.cmiSvátky = New ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem()
         Me.KryptonContextMenuItem1 = New ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem()
         Me.KryptonContextMenuSeparator1 = New ComponentFactory.Krypton.Toolkit.KryptonContextMenuSeparator()
@@ -149,15 +149,15 @@ Partial Class Form1
         '
         'KryptonContextMenuItems4
         '
-        Me.KryptonContextMenuItems4.Items.AddRange(New ComponentFactory.Krypton.Toolkit.KryptonContextMenuItemBase() {Me.cmiRozšířeníNaPlochu, Me.cmiZvýrazněníUpomínek, Me.cmiSvátky, Me.KryptonContextMenuItem1})
+        Me.KryptonContextMenuItems4.Items.AddRange(New ComponentFactory.Krypton.Toolkit.KryptonContextMenuItemBase() {Me.cmiRychlýPřehled, Me.cmiPročištěníGrafu, Me.cmiSvátky, Me.KryptonContextMenuItem1})
         '
-        'cmiRozšířeníNaPlochu
+        'cmiRychlýPřehled
         '
-        Me.cmiRozšířeníNaPlochu.Text = "Rychlý přehled"
+        Me.cmiRychlýPřehled.Text = "Rychlý přehled"
         '
-        'cmiZvýrazněníUpomínek
+        'cmiPročištěníGrafu
         '
-        Me.cmiZvýrazněníUpomínek.Text = "Pročištění grafu"
+        Me.cmiPročištěníGrafu.Text = "Pročištění grafu"
         '
         'cmiSvátky
         '
@@ -802,8 +802,8 @@ Partial Class Form1
     Friend WithEvents raldaTroKontextMenu As ComponentFactory.Krypton.Toolkit.KryptonContextMenu
     Friend WithEvents KryptonContextMenuHeading2 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuHeading
     Friend WithEvents KryptonContextMenuItems4 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItems
-    Friend WithEvents cmiRozšířeníNaPlochu As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
-    Friend WithEvents cmiZvýrazněníUpomínek As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
+    Friend WithEvents cmiRychlýPřehled As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
+    Friend WithEvents cmiPročištěníGrafu As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
     Friend WithEvents cmiSvátky As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
     Friend WithEvents KryptonContextMenuSeparator1 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuSeparator
     Friend WithEvents KryptonContextMenuItems5 As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItems

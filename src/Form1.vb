@@ -322,7 +322,7 @@ Public Class Form1
         Me.WindowState = FormWindowState.Normal
     End Sub
 
-    Public Sub zápsiJumplistu()
+    Public Sub zápisJumplistu()
 
         Try
             ' Any failure while building the jump list is swallowed, leaving the previous list in
@@ -342,26 +342,26 @@ Public Class Form1
                 MYjumplist.AddCustomCategories(JumpListNote)
             End If
 
-            Dim rollback As New JumpListLink(System.Reflection.Assembly.GetExecutingAssembly.Location, Me.Text)
-            rollback.Title = "Aktivovat program"
-            rollback.Arguments = "actme"
-            JumpListTasks.AddJumpListItems(rollback)
+            Dim aktivovat As New JumpListLink(System.Reflection.Assembly.GetExecutingAssembly.Location, Me.Text)
+            aktivovat.Title = "Aktivovat program"
+            aktivovat.Arguments = "actme"
+            JumpListTasks.AddJumpListItems(aktivovat)
 
-            Dim note As New JumpListLink(System.Reflection.Assembly.GetExecutingAssembly.Location, Me.Text)
-            note.Title = "Zálohování poznámek"
-            note.Arguments = "backup"
-            JumpListTasks.AddJumpListItems(note)
+            Dim zálohování As New JumpListLink(System.Reflection.Assembly.GetExecutingAssembly.Location, Me.Text)
+            zálohování.Title = "Zálohování poznámek"
+            zálohování.Arguments = "backup"
+            JumpListTasks.AddJumpListItems(zálohování)
 
-            Dim timer As New JumpListLink(System.Reflection.Assembly.GetExecutingAssembly.Location, Me.Text)
-            timer.Title = "Manažer poznámek"
-            timer.Arguments = "manager"
-            JumpListTasks.AddJumpListItems(timer)
+            Dim manažer As New JumpListLink(System.Reflection.Assembly.GetExecutingAssembly.Location, Me.Text)
+            manažer.Title = "Manažer poznámek"
+            manažer.Arguments = "manager"
+            JumpListTasks.AddJumpListItems(manažer)
 
             MYjumplist.AddCustomCategories(JumpListTasks)
 
-            Dim JumpListQuesion As JumpListCustomCategory = New JumpListCustomCategory("Online")
-            JumpListQuesion.AddJumpListItems(New JumpListLink("http:\\www.software-web.example", "Navštívit web programu"))
-            MYjumplist.AddCustomCategories(JumpListQuesion)
+            Dim JumpListOnline As JumpListCustomCategory = New JumpListCustomCategory("Online")
+            JumpListOnline.AddJumpListItems(New JumpListLink("http:\\www.software-web.example", "Navštívit web programu"))
+            MYjumplist.AddCustomCategories(JumpListOnline)
             MYjumplist.Refresh()
 
 
@@ -421,8 +421,8 @@ Public Class Form1
         Me.Refresh()
 
         LoadDrivers = ini.ReadString("Drive", "drv3", "E")
-        Dim detailsold As DetailControl = New DetailControl
-        pan03.Controls.Add(detailsold)
+        Dim details3 As DetailControl = New DetailControl
+        pan03.Controls.Add(details3)
         panProcento.Size = New System.Drawing.Size(21, panProcento.Size.Height)
         Me.Refresh()
 
@@ -433,20 +433,20 @@ Public Class Form1
         Me.Refresh()
 
         LoadDrivers = ini.ReadString("Drive", "drv5", "G")
-        Dim details As DetailControl = New DetailControl
-        pan05.Controls.Add(details)
+        Dim details5 As DetailControl = New DetailControl
+        pan05.Controls.Add(details5)
         panProcento.Size = New System.Drawing.Size(35, panProcento.Size.Height)
         Me.Refresh()
 
         LoadDrivers = ini.ReadString("Drive", "drv6", "H")
-        Dim deetails As DetailControl = New DetailControl
-        pan06.Controls.Add(deetails)
+        Dim details6 As DetailControl = New DetailControl
+        pan06.Controls.Add(details6)
         panProcento.Size = New System.Drawing.Size(42, panProcento.Size.Height)
         Me.Refresh()
 
         LoadDrivers = ini.ReadString("Drive", "drv7", "I")
-        Dim de As DetailControl = New DetailControl
-        pan07.Controls.Add(de)
+        Dim details7 As DetailControl = New DetailControl
+        pan07.Controls.Add(details7)
         panProcento.Size = New System.Drawing.Size(49, panProcento.Size.Height)
         Me.Refresh()
 
@@ -590,7 +590,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub cmiRozšířeníNaPlochu_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmiRozšířeníNaPlochu.Click
+    Private Sub cmiRychlýPřehled_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmiRychlýPřehled.Click
         InternCommand = "Přehled"
         form2.ShowDialog()
     End Sub
@@ -889,7 +889,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub cmiZvýrazněníUpomínek_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmiZvýrazněníUpomínek.Click
+    Private Sub cmiPročištěníGrafu_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmiPročištěníGrafu.Click
         InternCommand = "Pročistit"
         form2.ShowDialog()
     End Sub

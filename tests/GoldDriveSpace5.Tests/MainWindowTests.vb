@@ -246,7 +246,7 @@ Public Class MainWindowTests
     Public Sub MenuAndCaptionButtons_OpenTheirWindowsAtTheirSections_AndClose()
         Ui.Run(Sub()
                    Dim main As Form1 = StartMain()
-                   For Each choice In {(main.cmiRozšířeníNaPlochu, 1), (main.cmiZvýrazněníUpomínek, 3), (main.KryptonContextMenuItem1, 4)}
+                   For Each choice In {(main.cmiRychlýPřehled, 1), (main.cmiPročištěníGrafu, 3), (main.KryptonContextMenuItem1, 4)}
                        InWindow(Of form2)(Sub() choice.Item1.PerformClick(),
                                           Sub(settings) Assert.Equal(choice.Item2, Array.FindIndex({settings.hbtnSlot1, settings.hbtnSlot2, settings.hbtnSlot3, settings.hbtnSlot4}, AddressOf IsOpen) + 1))
                    Next
@@ -275,14 +275,14 @@ Public Class MainWindowTests
         Ui.Run(Sub()
                    Dim note As String = Path.GetTempFileName()
                    Dim main As Form1 = StartMain(Ini("[JumpList]", "Item1Name=Nákup", "Item1Path=" & note))
-                   main.zápsiJumplistu()
+                   main.zápisJumplistu()
                    Assert.Equal({"Nejoblíbenější poznámka", "Úkoly", "Online"}, main.MYjumplist.Categories.Select(Function(c) c.Name))
                    Assert.Equal("Nákup", main.MYjumplist.Categories(0).Items.Single().Title)
                    Assert.Equal(Chr(34) & note & Chr(34), main.MYjumplist.Categories(0).Items.Single().Arguments)
                    Assert.Equal({"actme", "backup", "manager"}, main.MYjumplist.Categories(1).Items.Select(Function(l) l.Arguments))
 
                    File.Delete(note)
-                   main.zápsiJumplistu()
+                   main.zápisJumplistu()
                    Assert.Equal({"Úkoly", "Online"}, main.MYjumplist.Categories.Select(Function(c) c.Name))
                End Sub)
     End Sub

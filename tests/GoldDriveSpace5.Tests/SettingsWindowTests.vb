@@ -7,7 +7,7 @@ Public Class SettingsWindowTests
     Public Sub DriveLetters_AreUpperCased_OtherCharactersRefused_AndSavingRebuildsTheOverview()
         Ui.Run(Sub()
                    Dim main As Form1 = StartMain()
-                   InWindow(Of form2)(Sub() main.cmiRozšířeníNaPlochu.PerformClick(),
+                   InWindow(Of form2)(Sub() main.cmiRychlýPřehled.PerformClick(),
                                       Sub(settings)
                                           Assert.Equal("C", settings.tbP1.Text)
                                           settings.tbP1.Text = "x"
@@ -34,7 +34,7 @@ Public Class SettingsWindowTests
                    Dim main As Form1 = StartMain(Ini("[DriveInfo-C]", "Scann_0=50", "Scann_1=50", "Scann_2=60", "Scann_3=60", "Scann_5=60", "Scann_7=50",
                                                      "[DriveInfo-D]", "Scann_0=50", "Scann_1=50",
                                                      "[DriveDateScann]", "Scann_0=a", "Scann_1=b", "Scann_2=c", "Scann_3=d", "Scann_4=e", "Scann_5=f"))
-                   InWindow(Of form2)(Sub() main.cmiZvýrazněníUpomínek.PerformClick(),
+                   InWindow(Of form2)(Sub() main.cmiPročištěníGrafu.PerformClick(),
                                       Sub(settings)
                                           Ui.Answer(DialogResult.OK)
                                           settings.KryptonButton1.PerformClick()
@@ -71,7 +71,7 @@ Public Class SettingsWindowTests
     Public Sub Sections_OpenAtTheCommand_AndHeaderButtonsExpandAndCollapseThem()
         Ui.Run(Sub()
                    Dim main As Form1 = StartMain()
-                   InWindow(Of form2)(Sub() main.cmiZvýrazněníUpomínek.PerformClick(),
+                   InWindow(Of form2)(Sub() main.cmiPročištěníGrafu.PerformClick(),
                                       Sub(settings)
                                           Assert.Equal(settings.bgSlot3.MaximumSize.Height, settings.bgSlot3.Height)
                                           Assert.Equal(settings.bgSlot1.MinimumSize.Height, settings.bgSlot1.Height)
